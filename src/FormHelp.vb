@@ -1,9 +1,10 @@
 Public Class FormHelp
 
     ''' <summary>
-    ''' Hides instead of closing, so the form is not disposed and can be shown again.
+    ''' Ends ShowDialog through DialogResult, which hides the form without disposing it, so it can
+    ''' be shown again; a plain Hide leaves the owner disabled under Mono.
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Me.Hide()
+        Me.DialogResult = System.Windows.Forms.DialogResult.OK
     End Sub
 End Class

@@ -1,6 +1,96 @@
 Partial Public Class ShapeTemplates
     Inherits System.Windows.Forms.Form
 
+    Friend WithEvents Button9 As System.Windows.Forms.Button
+    Friend WithEvents Button8 As System.Windows.Forms.Button
+    Friend WithEvents Button6 As System.Windows.Forms.Button
+    Friend WithEvents Button5 As System.Windows.Forms.Button
+    Friend WithEvents Button4 As System.Windows.Forms.Button
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents RadioButton91 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton90 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton89 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton88 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton87 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton86 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton85 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton84 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton83 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton82 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton81 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton80 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton79 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton78 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton77 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton76 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton75 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton74 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton73 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton72 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton71 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton70 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton69 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton68 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton67 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton66 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton65 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton64 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton63 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton62 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton61 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton60 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton59 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton58 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton57 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton56 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton55 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton54 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton53 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton52 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton51 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton50 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton48 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton47 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton46 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton45 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton44 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton43 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton42 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton41 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton40 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton39 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton38 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton37 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton36 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton35 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton34 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton33 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton32 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton31 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton30 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton29 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton28 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton27 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton26 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton25 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton24 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton23 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton22 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton21 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton20 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton19 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton18 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton17 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton16 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton15 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton14 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton13 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton12 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton11 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton10 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton9 As System.Windows.Forms.RadioButton
     Friend WithEvents RadioButton8 As System.Windows.Forms.RadioButton
     Friend WithEvents RadioButton7 As System.Windows.Forms.RadioButton
     Friend WithEvents Label8 As System.Windows.Forms.Label
@@ -34,6 +124,149 @@ Partial Public Class ShapeTemplates
     Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox
     Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
     Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+
+    Dim radbutnumber As Integer
+
+    Public Sub New()
+        ' Вызов требуется для конструктора форм Windows Forms.
+        InitializeComponent()
+        ' The option handlers run inside InitializeComponent before the picture boxes and the
+        ' Rotation slider get their sizes and values, so the previews are drawn again here.
+        displ()
+    End Sub
+
+    ReadOnly Property Shape0() As Integer
+        Get
+            Shape0 = ideclmode.isets.shapes
+        End Get
+    End Property
+    ReadOnly Property Shape1() As Integer
+        Get
+            Shape1 = ideclmode.isets.shapes1
+        End Get
+    End Property
+    ReadOnly Property shpparam1() As Integer
+        Get
+            shpparam1 = TrackBar4.Value
+        End Get
+    End Property
+    ReadOnly Property shpparam2() As Integer
+        Get
+            shpparam2 = TrackBar5.Value
+        End Get
+    End Property
+    ReadOnly Property shpparam3() As Integer
+        Get
+            shpparam3 = TrackBar6.Value
+        End Get
+    End Property
+    ReadOnly Property shpar1() As Integer
+        Get
+            shpar1 = TrackBar7.Value
+        End Get
+    End Property
+    ReadOnly Property shpar2() As Integer
+        Get
+            shpar2 = TrackBar8.Value
+        End Get
+    End Property
+    ReadOnly Property shpar3() As Integer
+        Get
+            shpar3 = TrackBar9.Value
+        End Get
+    End Property
+    ReadOnly Property Alpha() As Integer
+        Get
+            Alpha = TrackBar1.Value
+        End Get
+    End Property
+    ReadOnly Property distort() As Integer
+        Get
+            distort = TrackBar2.Value
+        End Get
+    End Property
+    ReadOnly Property prospect() As Integer
+        Get
+            prospect = TrackBar3.Value
+        End Get
+    End Property
+    ReadOnly Property orientxy() As Integer
+        Get
+            If RadioButton1.Checked = True Then
+                orientxy = 1
+            Else
+                orientxy = 0
+            End If
+        End Get
+    End Property
+    ReadOnly Property povorxy() As Integer
+        Get
+            If RadioButton6.Checked = True Then
+                povorxy = 4
+            ElseIf RadioButton5.Checked = True Then
+                povorxy = 3
+            ElseIf RadioButton4.Checked = True Then
+                povorxy = 2
+            Else
+                povorxy = 1
+            End If
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Draws the previews from the sliders: PictureBox1 the sum of both components, PictureBox2
+    ''' the first alone and PictureBox3 the second alone. A component left out is given as code 0
+    ''' with parameters 0, which adds nothing to the sum.
+    ''' </summary>
+    Private Sub displ()
+        Dim shapes As Integer = ideclmode.isets.shapes
+        Dim shapes1 As Integer = ideclmode.isets.shapes1
+        displpic(PictureBox1, shapes, shapes1, TrackBar4.Value, TrackBar5.Value, TrackBar6.Value, TrackBar7.Value, TrackBar8.Value, TrackBar9.Value)
+        displpic(PictureBox2, shapes, 0, TrackBar4.Value, TrackBar5.Value, TrackBar6.Value, 0, 0, 0)
+        displpic(PictureBox3, 0, shapes1, 0, 0, 0, TrackBar7.Value, TrackBar8.Value, TrackBar9.Value)
+        ' MainInput wrote the codes of the last preview into isets.
+        ideclmode.isets.shapes = shapes
+        ideclmode.isets.shapes1 = shapes1
+    End Sub
+
+    ''' <summary>
+    ''' Generates one outline at the picture box size and fits it, rotated and distorted, into the
+    ''' box with a 5 pixel margin.
+    ''' </summary>
+    Private Sub displpic(ByVal picBox As PictureBox, ByVal shapes As Integer, ByVal shapes1 As Integer, _
+                         ByVal shpparam1 As Integer, ByVal shpparam2 As Integer, ByVal shpparam3 As Integer, _
+                         ByVal shpar1 As Integer, ByVal shpar2 As Integer, ByVal shpar3 As Integer)
+        Dim width As Integer = picBox.Width
+        Dim height As Integer = picBox.Height
+        ig.MainInput(width, width, height, 0, 0, shapes, shapes1, shpparam1, shpparam2, shpparam3, _
+                     shpar1, shpar2, shpar3, orientxy, povorxy, Alpha, prospect, distort)
+        Dim i As Integer
+        Dim minx, miny, maxx, maxy As Integer
+        minx = ig.resultX(0)
+        maxx = minx
+        miny = ig.resultY(0)
+        maxy = miny
+        For i = 1 To ig.linelength
+            minx = Math.Min(minx, ig.resultX(i))
+            maxx = Math.Max(maxx, ig.resultX(i))
+            miny = Math.Min(miny, ig.resultY(i))
+            maxy = Math.Max(maxy, ig.resultY(i))
+        Next
+        Dim k As Double = Math.Min((width - 10) / Math.Max(maxx - minx, 1), (height - 10) / Math.Max(maxy - miny, 1))
+        Dim dx As Double = (width - (maxx - minx) * k) / 2
+        Dim dy As Double = (height - (maxy - miny) * k) / 2
+        Dim pnt(ig.linelength) As Point
+        For i = 0 To ig.linelength
+            pnt(i).X = dx + (ig.resultX(i) - minx) * k
+            pnt(i).Y = dy + (ig.resultY(i) - miny) * k
+        Next
+        Dim buffer As New Bitmap(width, height)
+        Dim bm As Graphics = Graphics.FromImage(buffer)
+        bm.Clear(picBox.BackColor)
+        bm.DrawLines(Pens.Black, pnt)
+        bm.Dispose()
+        picBox.Image = buffer
+    End Sub
 
     ''' <summary>
     ''' Hide only makes the form invisible and does not dispose it, so the chosen shape and slider
