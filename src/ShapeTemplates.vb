@@ -269,11 +269,12 @@ Partial Public Class ShapeTemplates
     End Sub
 
     ''' <summary>
-    ''' Hide only makes the form invisible and does not dispose it, so the chosen shape and slider
-    ''' positions are still there when the same instance is shown again.
+    ''' Ending ShowDialog through DialogResult hides the form and does not dispose it, so the
+    ''' chosen shape and slider positions are still there when the same instance is shown again;
+    ''' a plain Hide leaves the owner disabled under Mono.
     ''' </summary>
-    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Me.Hide()
+    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
+        Me.DialogResult = System.Windows.Forms.DialogResult.OK
     End Sub
     ''' <summary>
     ''' Resets the three shape sliders before a shape applies its own defaults. Visibility is
@@ -785,6 +786,506 @@ Partial Public Class ShapeTemplates
         If (RadioButton50.Checked = True) Then
             initial1()
             ideclmode.isets.shapes1 = 0
+            displ()
+        End If
+    End Sub
+
+    Private Sub RadioButton1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton1.CheckedChanged
+        If (RadioButton1.Checked = True) Then
+            displ()
+        End If
+    End Sub
+
+    Private Sub RadioButton2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton2.CheckedChanged
+        If (RadioButton2.Checked = True) Then
+            displ()
+        End If
+    End Sub
+
+    Private Sub RadioButton3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton3.CheckedChanged
+        If (RadioButton3.Checked = True) Then
+            displ()
+        End If
+    End Sub
+
+    Private Sub RadioButton4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton4.CheckedChanged
+        If (RadioButton4.Checked = True) Then
+            displ()
+        End If
+    End Sub
+
+    Private Sub RadioButton5_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton5.CheckedChanged
+        If (RadioButton5.Checked = True) Then
+            displ()
+        End If
+    End Sub
+
+    Private Sub RadioButton6_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton6.CheckedChanged
+        If (RadioButton6.Checked = True) Then
+            displ()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Scroll is raised by a user's move only, not by the values the option handlers set.
+    ''' </summary>
+    Private Sub TrackBar_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrackBar1.Scroll, TrackBar2.Scroll, TrackBar3.Scroll, TrackBar4.Scroll, TrackBar5.Scroll, TrackBar6.Scroll, TrackBar7.Scroll, TrackBar8.Scroll, TrackBar9.Scroll
+        displ()
+    End Sub
+
+    ''' <summary>
+    ''' The "0" buttons set Rotation, Distortion and Perspective back to the values that change
+    ''' nothing.
+    ''' </summary>
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        TrackBar1.Value = 180
+        displ()
+    End Sub
+
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        TrackBar2.Value = 50
+        displ()
+    End Sub
+
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+        TrackBar3.Value = 50
+        displ()
+    End Sub
+
+    ''' <summary>
+    ''' Brings back the state the dialog opens in. The options' handlers do not run when their
+    ''' option is checked already, so their defaults are set here too.
+    ''' </summary>
+    Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
+        RadioButton1.Checked = True
+        RadioButton3.Checked = True
+        TrackBar1.Value = 180
+        TrackBar2.Value = 50
+        TrackBar3.Value = 50
+        RadioButton9.Checked = True
+        RadioButton50.Checked = True
+        initial()
+        initial1()
+        ideclmode.isets.shapes = 3
+        ideclmode.isets.shapes1 = 0
+        displ()
+    End Sub
+
+    ''' <summary>
+    ''' The second component's options are the counterparts of the first's at the same place,
+    ''' RadioButton(50 + k) of RadioButton(7 + k), writing shapes1 and sliders 7 to 9.
+    ''' </summary>
+    Private Sub RadioButton51_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton51.CheckedChanged
+        If (RadioButton51.Checked = True) Then
+            initial1()
+            ideclmode.isets.shapes1 = 1
+            TrackBar7.Value = 50
+            TrackBar8.Value = 50
+            TrackBar9.Value = 50
+            displ()
+        End If
+    End Sub
+
+    Private Sub RadioButton52_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton52.CheckedChanged
+        If (RadioButton52.Checked = True) Then
+            initial1()
+            ideclmode.isets.shapes1 = 3
+            displ()
+        End If
+    End Sub
+
+    Private Sub RadioButton53_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton53.CheckedChanged
+        If (RadioButton53.Checked = True) Then
+            initial1()
+            ideclmode.isets.shapes1 = 2
+            TrackBar7.Value = 20
+            TrackBar8.Value = 30
+            TrackBar9.Visible = False
+            displ()
+        End If
+    End Sub
+
+    Private Sub RadioButton54_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton54.CheckedChanged
+        If (RadioButton54.Checked = True) Then
+            initial1()
+            ideclmode.isets.shapes1 = 4
+            TrackBar9.Value = 50
+            displ()
+        End If
+    End Sub
+
+    Private Sub RadioButton55_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton55.CheckedChanged
+        If (RadioButton55.Checked = True) Then
+            initial1()
+            ideclmode.isets.shapes1 = 6
+            TrackBar7.Value = 20
+            TrackBar8.Value = 30
+            TrackBar9.Visible = False
+            displ()
+        End If
+    End Sub
+
+    Private Sub RadioButton56_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton56.CheckedChanged
+        If (RadioButton56.Checked = True) Then
+            initial1()
+            ideclmode.isets.shapes1 = 7
+            TrackBar8.Value = 50
+            TrackBar9.Visible = False
+            displ()
+        End If
+    End Sub
+
+    Private Sub RadioButton57_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton57.CheckedChanged
+        If (RadioButton57.Checked = True) Then
+            initial1()
+            ideclmode.isets.shapes1 = 9
+            TrackBar7.Value = 20
+            TrackBar8.Value = 30
+            TrackBar9.Visible = False
+            displ()
+        End If
+    End Sub
+
+    Private Sub RadioButton58_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton58.CheckedChanged
+        If (RadioButton58.Checked = True) Then
+            initial1()
+            ideclmode.isets.shapes1 = 5
+            TrackBar7.Value = 20
+            TrackBar8.Value = 30
+            TrackBar9.Value = 25
+            displ()
+        End If
+    End Sub
+
+    Private Sub RadioButton59_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton59.CheckedChanged
+        If (RadioButton59.Checked = True) Then
+            initial1()
+            ideclmode.isets.shapes1 = 8
+            TrackBar7.Value = 20
+            TrackBar8.Value = 30
+            displ()
+        End If
+    End Sub
+
+    Private Sub RadioButton60_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton60.CheckedChanged
+        If (RadioButton60.Checked = True) Then
+            initial1()
+            ideclmode.isets.shapes1 = 10
+            TrackBar7.Value = 20
+            TrackBar8.Value = 50
+            TrackBar9.Visible = False
+            displ()
+        End If
+    End Sub
+
+    Private Sub RadioButton61_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton61.CheckedChanged
+        If (RadioButton61.Checked = True) Then
+            initial1()
+            ideclmode.isets.shapes1 = 11
+            TrackBar7.Value = 20
+            TrackBar8.Value = 25
+            TrackBar9.Value = 50
+            displ()
+        End If
+    End Sub
+
+    Private Sub RadioButton62_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton62.CheckedChanged
+        If (RadioButton62.Checked = True) Then
+            initial1()
+            ideclmode.isets.shapes1 = 20
+            TrackBar7.Value = 20
+            TrackBar8.Value = 30
+            TrackBar9.Value = 50
+            TrackBar8.Visible = False
+            TrackBar9.Visible = False
+            displ()
+        End If
+    End Sub
+
+    Private Sub RadioButton63_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton63.CheckedChanged
+        If (RadioButton63.Checked = True) Then
+            initial1()
+            ideclmode.isets.shapes1 = 21
+            TrackBar7.Value = 50
+            TrackBar8.Value = 50
+            TrackBar9.Value = 50
+            TrackBar9.Visible = False
+            displ()
+        End If
+    End Sub
+
+    Private Sub RadioButton64_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton64.CheckedChanged
+        If (RadioButton64.Checked = True) Then
+            initial1()
+            ideclmode.isets.shapes1 = 22
+            TrackBar7.Value = 0
+            TrackBar8.Value = 0
+            TrackBar9.Value = 50
+            TrackBar7.Visible = False
+            TrackBar8.Visible = False
+            TrackBar9.Visible = False
+            displ()
+        End If
+    End Sub
+
+    Private Sub RadioButton65_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton65.CheckedChanged
+        If (RadioButton65.Checked = True) Then
+            initial1()
+            ideclmode.isets.shapes1 = 23
+            TrackBar7.Value = 70
+            TrackBar8.Value = 50
+            TrackBar9.Value = 50
+            TrackBar9.Visible = False
+            displ()
+        End If
+    End Sub
+
+    Private Sub RadioButton66_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton66.CheckedChanged
+        If (RadioButton66.Checked = True) Then
+            initial1()
+            ideclmode.isets.shapes1 = 28
+            TrackBar7.Value = 40
+            TrackBar8.Value = 50
+            TrackBar9.Value = 50
+            TrackBar9.Visible = False
+            displ()
+        End If
+    End Sub
+
+    Private Sub RadioButton67_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton67.CheckedChanged
+        If (RadioButton67.Checked = True) Then
+            initial1()
+            ideclmode.isets.shapes1 = 29
+            TrackBar7.Value = 20
+            TrackBar8.Value = 30
+            displ()
+        End If
+    End Sub
+
+    Private Sub RadioButton68_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton68.CheckedChanged
+        If (RadioButton68.Checked = True) Then
+            initial1()
+            ideclmode.isets.shapes1 = 30
+            TrackBar8.Value = 30
+            displ()
+        End If
+    End Sub
+
+    Private Sub RadioButton69_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton69.CheckedChanged
+        If (RadioButton69.Checked = True) Then
+            initial1()
+            ideclmode.isets.shapes1 = 31
+            TrackBar7.Value = 20
+            TrackBar8.Value = 30
+            displ()
+        End If
+    End Sub
+
+    Private Sub RadioButton70_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton70.CheckedChanged
+        If (RadioButton70.Checked = True) Then
+            initial1()
+            ideclmode.isets.shapes1 = 32
+            TrackBar7.Value = 50
+            TrackBar8.Value = 20
+            TrackBar9.Visible = False
+            displ()
+        End If
+    End Sub
+
+    Private Sub RadioButton71_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton71.CheckedChanged
+        If (RadioButton71.Checked = True) Then
+            initial1()
+            ideclmode.isets.shapes1 = 33
+            TrackBar7.Value = 20
+            TrackBar8.Value = 30
+            TrackBar9.Visible = False
+            displ()
+        End If
+    End Sub
+
+    Private Sub RadioButton72_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton72.CheckedChanged
+        If (RadioButton72.Checked = True) Then
+            initial1()
+            ideclmode.isets.shapes1 = 34
+            TrackBar7.Value = 20
+            TrackBar8.Value = 30
+            TrackBar9.Value = 50
+            displ()
+        End If
+    End Sub
+
+    Private Sub RadioButton73_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton73.CheckedChanged
+        If (RadioButton73.Checked = True) Then
+            initial1()
+            ideclmode.isets.shapes1 = 35
+            TrackBar7.Value = 20
+            TrackBar8.Value = 30
+            displ()
+        End If
+    End Sub
+
+    Private Sub RadioButton74_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton74.CheckedChanged
+        If (RadioButton74.Checked = True) Then
+            initial1()
+            ideclmode.isets.shapes1 = 36
+            TrackBar7.Value = 50
+            displ()
+        End If
+    End Sub
+
+    Private Sub RadioButton75_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton75.CheckedChanged
+        If (RadioButton75.Checked = True) Then
+            initial1()
+            ideclmode.isets.shapes1 = 37
+            TrackBar7.Value = 20
+            TrackBar8.Value = 30
+            displ()
+        End If
+    End Sub
+
+    Private Sub RadioButton76_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton76.CheckedChanged
+        If (RadioButton76.Checked = True) Then
+            initial1()
+            ideclmode.isets.shapes1 = 38
+            TrackBar7.Value = 20
+            TrackBar8.Value = 30
+            displ()
+        End If
+    End Sub
+
+    Private Sub RadioButton77_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton77.CheckedChanged
+        If (RadioButton77.Checked = True) Then
+            initial1()
+            ideclmode.isets.shapes1 = 39
+            TrackBar7.Value = 20
+            TrackBar8.Value = 100
+            TrackBar9.Value = 50
+            displ()
+        End If
+    End Sub
+
+    Private Sub RadioButton78_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton78.CheckedChanged
+        If (RadioButton78.Checked = True) Then
+            initial1()
+            ideclmode.isets.shapes1 = 40
+            displ()
+        End If
+    End Sub
+
+    Private Sub RadioButton79_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton79.CheckedChanged
+        If (RadioButton79.Checked = True) Then
+            initial1()
+            ideclmode.isets.shapes1 = 41
+            TrackBar7.Value = 50
+            TrackBar8.Value = 70
+            TrackBar9.Value = 70
+            displ()
+        End If
+    End Sub
+
+    Private Sub RadioButton80_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton80.CheckedChanged
+        If (RadioButton80.Checked = True) Then
+            initial1()
+            ideclmode.isets.shapes1 = 12
+            TrackBar7.Value = 0
+            TrackBar8.Value = 0
+            TrackBar9.Value = 50
+            displ()
+        End If
+    End Sub
+
+    Private Sub RadioButton81_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton81.CheckedChanged
+        If (RadioButton81.Checked = True) Then
+            initial1()
+            ideclmode.isets.shapes1 = 13
+            TrackBar9.Value = 50
+            displ()
+        End If
+    End Sub
+
+    Private Sub RadioButton82_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton82.CheckedChanged
+        If (RadioButton82.Checked = True) Then
+            initial1()
+            ideclmode.isets.shapes1 = 14
+            displ()
+        End If
+    End Sub
+
+    Private Sub RadioButton83_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton83.CheckedChanged
+        If (RadioButton83.Checked = True) Then
+            initial1()
+            ideclmode.isets.shapes1 = 15
+            TrackBar9.Value = 50
+            displ()
+        End If
+    End Sub
+
+    Private Sub RadioButton84_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton84.CheckedChanged
+        If (RadioButton84.Checked = True) Then
+            initial1()
+            ideclmode.isets.shapes1 = 16
+            TrackBar9.Value = 50
+            displ()
+        End If
+    End Sub
+
+    Private Sub RadioButton85_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton85.CheckedChanged
+        If (RadioButton85.Checked = True) Then
+            initial1()
+            ideclmode.isets.shapes1 = 17
+            TrackBar9.Value = 50
+            displ()
+        End If
+    End Sub
+
+    Private Sub RadioButton86_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton86.CheckedChanged
+        If (RadioButton86.Checked = True) Then
+            initial1()
+            ideclmode.isets.shapes1 = 18
+            displ()
+        End If
+    End Sub
+
+    Private Sub RadioButton87_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton87.CheckedChanged
+        If (RadioButton87.Checked = True) Then
+            initial1()
+            ideclmode.isets.shapes1 = 19
+            TrackBar9.Value = 50
+            displ()
+        End If
+    End Sub
+
+    Private Sub RadioButton88_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton88.CheckedChanged
+        If (RadioButton88.Checked = True) Then
+            initial1()
+            ideclmode.isets.shapes1 = 24
+            TrackBar9.Value = 50
+            displ()
+        End If
+    End Sub
+
+    Private Sub RadioButton89_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton89.CheckedChanged
+        If (RadioButton89.Checked = True) Then
+            initial1()
+            ideclmode.isets.shapes1 = 25
+            TrackBar9.Value = 50
+            displ()
+        End If
+    End Sub
+
+    Private Sub RadioButton90_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton90.CheckedChanged
+        If (RadioButton90.Checked = True) Then
+            initial1()
+            ideclmode.isets.shapes1 = 26
+            TrackBar9.Value = 50
+            displ()
+        End If
+    End Sub
+
+    Private Sub RadioButton91_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton91.CheckedChanged
+        If (RadioButton91.Checked = True) Then
+            initial1()
+            ideclmode.isets.shapes1 = 27
             displ()
         End If
     End Sub

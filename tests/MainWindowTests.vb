@@ -132,4 +132,35 @@ Public Class MainWindowTests
             Assert.True(f.Enabled)
         Next
     End Sub
+
+    <Fact>
+    Public Sub ToolBoxOkDrawsTheChosenShapeAndKeepsTheChoice()
+        Dim f As Form1 = MainForm()
+        SetShape(f, 300, 200, 50, 60)
+        f.Button1.PerformClick()
+        Dim oval As String = Outline(f.Pic11.Image)
+        Dim reopened As Boolean
+        WhenModal(Sub(window)
+                      shtempl.RadioButton8.Checked = True
+                      shtempl.RadioButton2.Checked = True
+                      shtempl.Button6.PerformClick()
+                  End Sub)
+        f.Button2.PerformClick()
+        Assert.False(shtempl.Visible)
+        Assert.True(f.Enabled)
+        Assert.Equal(New Integer() {1, 0, 50, 50, 50, 0}, New Integer() {sets.shapes, sets.shapes1, sets.shpparam1, sets.shpparam2, sets.shpparam3, sets.orientxy})
+        Dim rombus As String = Outline(f.Pic11.Image)
+        Assert.NotEqual(oval, rombus)
+        AssertNear(New Rectangle(50, 60, 300, 200), DrawnBounds(f.Pic11.Image, f.Pic11.BackColor))
+
+        ' Opened again, the dialog shows the same choice; Default and OK bring back the oval.
+        WhenModal(Sub(window)
+                      reopened = shtempl.RadioButton8.Checked And shtempl.RadioButton2.Checked
+                      shtempl.Button9.PerformClick()
+                      shtempl.Button6.PerformClick()
+                  End Sub)
+        f.Button2.PerformClick()
+        Assert.True(reopened)
+        Assert.Equal(oval, Outline(f.Pic11.Image))
+    End Sub
 End Class
