@@ -10,7 +10,9 @@ Public Class ShapeSelection
         my1 = Me.ClientSize.Height
         X = Math.Floor(e.X / Me.shagX) + 1
         Y = Math.Floor(e.Y / Me.shagY) + 1
-        Me.Hide()
+        ' DialogResult ends ShowDialog without disposing the picker; a plain Hide leaves the owner
+        ' disabled under Mono.
+        Me.DialogResult = System.Windows.Forms.DialogResult.OK
     End Sub
     WriteOnly Property PanelNumber() As Integer
         Set(ByVal Value As Integer)

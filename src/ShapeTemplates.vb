@@ -872,6 +872,35 @@ Partial Public Class ShapeTemplates
     End Sub
 
     ''' <summary>
+    ''' The Help buttons open the picker for their component and check the option at the clicked
+    ''' cell, counting the component's options in the order of their numbers.
+    ''' </summary>
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
+        shapeselect.PanelNumber = 1
+        If shapeselect.ShowDialog(Me) = System.Windows.Forms.DialogResult.OK Then
+            selectshape(GroupBox3, 7)
+        End If
+    End Sub
+
+    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
+        shapeselect.PanelNumber = 2
+        If shapeselect.ShowDialog(Me) = System.Windows.Forms.DialogResult.OK Then
+            selectshape(GroupBox4, 50)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Checks option firstnumber + k of the group for the picker's cell k; a cell past the 42
+    ''' options changes nothing. Checking runs the option's own handler.
+    ''' </summary>
+    Private Sub selectshape(ByVal group As GroupBox, ByVal firstnumber As Integer)
+        Dim k As Integer = (shapeselect.shY - 1) * 14 + (shapeselect.shX - 1)
+        If k < 42 Then
+            CType(group.Controls("RadioButton" & (firstnumber + k)), RadioButton).Checked = True
+        End If
+    End Sub
+
+    ''' <summary>
     ''' The second component's options are the counterparts of the first's at the same place,
     ''' RadioButton(50 + k) of RadioButton(7 + k), writing shapes1 and sliders 7 to 9.
     ''' </summary>

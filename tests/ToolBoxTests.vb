@@ -148,4 +148,35 @@ Public Class ToolBoxTests
         Assert.True(d.RadioButton9.Checked And d.RadioButton50.Checked)
         Assert.Equal(opening, Previews())
     End Sub
+
+    ''' <summary>
+    ''' Opens the picker from a Help button and clicks its picture at (x, y).
+    ''' </summary>
+    Private Shared Sub Pick(ByVal help As Button, ByVal x As Integer, ByVal y As Integer)
+        WhenModal(Sub(picker) Mouse(picker, "MouseDown", MouseButtons.Left, x, y))
+        help.PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub HelpButtonsCheckTheOptionAtThePickedCell()
+        ' Second cell of the first row: the first component's Rombus, with its slider defaults.
+        Pick(d.Button4, 35, 5)
+        Assert.True(d.RadioButton8.Checked)
+        Assert.Equal(New Integer() {1, 50}, New Integer() {d.Shape0, d.shpparam1})
+        ' Third cell of the second row: k = 16, the second component's RadioButton66.
+        Pick(d.Button5, 64, 32)
+        Assert.True(d.RadioButton66.Checked)
+        Assert.True(d.RadioButton8.Checked)
+        Assert.True(d.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub APickedCellPastTheLastOptionChangesNothing()
+        Dim before() As String = Previews()
+        Pick(d.Button4, 5, 87)
+        Pick(d.Button5, 380, 87)
+        Assert.True(d.RadioButton9.Checked And d.RadioButton50.Checked)
+        Assert.Equal(New Integer() {3, 0}, New Integer() {d.Shape0, d.Shape1})
+        Assert.Equal(before, Previews())
+    End Sub
 End Class
