@@ -20,6 +20,12 @@ Public Class MainWindowTests
         Assert.InRange(actual.Bottom, expected.Bottom - 2, expected.Bottom + 2)
     End Sub
 
+    Private Shared Sub Drag(ByVal f As Form1, ByVal button As MouseButtons, ByVal x0 As Integer, ByVal y0 As Integer, ByVal x1 As Integer, ByVal y1 As Integer)
+        Mouse(f.Pic11, "MouseDown", button, x0, y0)
+        Mouse(f.Pic11, "MouseMove", button, x1, y1)
+        Mouse(f.Pic11, "MouseUp", button, x1, y1)
+    End Sub
+
     <Fact>
     Public Sub DrawPaintsTheOvalInsideTheSpinnersRectangle()
         Dim f As Form1 = MainForm()
@@ -36,16 +42,12 @@ Public Class MainWindowTests
     Public Sub LeftDragSetsTheSpinnersAndDrawsIntoTheRectangle()
         Dim f As Form1 = MainForm()
         SetShape(f, 100, 100, 10, 10)
-        Mouse(f.Pic11, "MouseDown", MouseButtons.Left, 400, 300)
-        Mouse(f.Pic11, "MouseMove", MouseButtons.Left, 100, 100)
-        Mouse(f.Pic11, "MouseUp", MouseButtons.Left, 100, 100)
+        Drag(f, MouseButtons.Left, 400, 300, 100, 100)
         Assert.Equal(New Decimal() {300, 200, 300, 100, 100}, New Decimal() {f.NumericUpDown1.Value, f.NumericUpDown2.Value, f.NumericUpDown3.Value, f.NumericUpDown4.Value, f.NumericUpDown5.Value})
         AssertNear(New Rectangle(100, 100, 300, 200), DrawnBounds(f.Pic11.Image, f.Pic11.BackColor))
 
         ' A drag under 5 pixels both ways leaves the spinners as they were.
-        Mouse(f.Pic11, "MouseDown", MouseButtons.Left, 200, 200)
-        Mouse(f.Pic11, "MouseMove", MouseButtons.Left, 204, 196)
-        Mouse(f.Pic11, "MouseUp", MouseButtons.Left, 204, 196)
+        Drag(f, MouseButtons.Left, 200, 200, 204, 196)
         Assert.Equal(New Decimal() {300, 200, 100, 100}, New Decimal() {f.NumericUpDown1.Value, f.NumericUpDown2.Value, f.NumericUpDown4.Value, f.NumericUpDown5.Value})
     End Sub
 
@@ -55,9 +57,7 @@ Public Class MainWindowTests
         SetShape(f, 300, 200, 50, 60)
         f.Button1.PerformClick()
         Dim picture As New Bitmap(f.Pic11.Image)
-        Mouse(f.Pic11, "MouseDown", MouseButtons.Right, 40, 50)
-        Mouse(f.Pic11, "MouseMove", MouseButtons.Right, 240, 150)
-        Mouse(f.Pic11, "MouseUp", MouseButtons.Right, 240, 150)
+        Drag(f, MouseButtons.Right, 40, 50, 240, 150)
         Dim part As Bitmap = ClipboardImage()
         Assert.Equal(New Size(200, 100), part.Size)
         For Each p As Point In New Point() {New Point(0, 0), New Point(160, 10), New Point(10, 99), New Point(199, 50)}
