@@ -22,13 +22,14 @@ Module Helpers
     End Sub
 
     ''' <summary>
-    ''' Runs answer on the next modal window that opens, from a timer of the modal loop.
+    ''' Runs answer on the next modal window that opens, the newest where one opens over another,
+    ''' from a timer of the modal loop.
     ''' </summary>
     Sub WhenModal(ByVal answer As Action(Of Form))
         Dim t As New Timer()
         t.Interval = 100
         AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+                               For Each f As Form In Application.OpenForms.Cast(Of Form)().Reverse().ToArray()
                                    If f.Modal AndAlso f.Visible Then
                                        t.Stop()
                                        t.Dispose()
