@@ -590,7 +590,7 @@ Class Bordercl
     Private Function triangle1(ByVal i As Integer) As Single
         Dim j As Integer = IIf(i > midlx, contupd - i, i)
         If j > (contupd * shpparam2) / 200 Then
-            triangle1 = directline((contupd * shpparam2) / 200, 0, midlx, contupd * shpparam1 / 100, j)
+            triangle1 = directline((contupd * shpparam2) / 200, 0, midlx, contleftd * shpparam1 / 100, j)
         Else
             triangle1 = 0
         End If

@@ -73,10 +73,10 @@ Module ideclmode
     Public Const g180onpi As Double = 57.2958       '/*(180 / PI)*/
 
     ''' <summary>
-    ''' Last point index rtn1 can hold; an outline with more than 90001 points makes the copy in
-    ''' linebuildingmodule throw.
+    ''' Last point index rtn1 can hold, 2 * contup for the Density spinner's largest value 100000;
+    ''' an outline with more than 200001 points makes the copy in linebuildingmodule throw.
     ''' </summary>
-    Public Const maximumpointsselectiion As Integer = 90000
+    Public Const maximumpointsselectiion As Integer = 200000
     ''' <summary>
     ''' One copy for the whole program: every new igshape resets it through iDefault, and MainInput
     ''' overwrites it.

@@ -38,7 +38,7 @@ Public Class igshape
     ''' <summary>
     ''' Last valid point index, not the point count.
     ''' </summary>
-    ReadOnly Property linelength() As Short
+    ReadOnly Property linelength() As Integer
         Get
             linelength = linelength1
         End Get

@@ -43,6 +43,19 @@ Public Class GeneratorTests
         Assert.Equal(2, isets.contup)
         Assert.Equal(4, igen.linelength)
         Assert.Equal(pnt(0), pnt(4))
+        ' The spinner's largest density still fits the point store.
+        pnt = Build(100000, 200, 100)
+        Assert.Equal(200000, igen.linelength)
+        Assert.Equal(pnt(0), pnt(200000))
+    End Sub
+
+    <Fact>
+    Public Sub TriangleSecondEdgePeaksAtItsShareOfTheDepthAtAnyDensity()
+        ' Code 4's second edge rises to shpparam1 (50) % of the depth mid-length: y 20 + 99 / 2.
+        For Each density As Integer In New Integer() {41, 201}
+            Dim secondedge = Build(density, 200, 100, shapes:=4).Skip(density).Take(density)
+            Assert.InRange(secondedge.Min(Function(p) p.Y), 69, 70)
+        Next
     End Sub
 
     <Fact>
