@@ -244,6 +244,8 @@ Public Class Form1
         For i = 0 To (hnl)
             bm.DrawLines(Pen1, linecoord)
         Next
+        bm.Dispose()
+        Pen1.Dispose()
         Pic11.Image = buffer
         ' True keeps the image on the clipboard after the program exits.
         System.Windows.Forms.Clipboard.SetDataObject(buffer, True)
@@ -301,6 +303,7 @@ Public Class Form1
         Dim bm As Graphics = Graphics.FromImage(buffer)
         bm.Clear(picBox.BackColor)
         bm.DrawLines(Pen1, linecoord)
+        bm.Dispose()
         Pen1.Dispose()
         picBox.Image = buffer
         picBox.Refresh()
@@ -321,12 +324,15 @@ Public Class Form1
         ' pnts holds the rectangle from the last mouse move, so a click with no movement reuses
         ' the previous one; a zero width or height returns before creating the bitmap.
         If dx < 1 Or dy < 1 Then
+            mb.Dispose()
             Exit Sub
         End If
         Dim b As New Bitmap(dx, dy)
         Dim g As Graphics = Graphics.FromImage(b)
         Dim cc As New Rectangle(pnts(0).X, pnts(0).Y, dx, dy)
         g.DrawImage(mb, 0, 0, cc, GraphicsUnit.Pixel)
+        g.Dispose()
+        mb.Dispose()
         Clipboard.SetDataObject(b, True)
     End Sub
 
