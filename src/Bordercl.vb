@@ -752,14 +752,14 @@ Class Bordercl
         End If
         ' Each half-wave spans contupd * shpparam2 / 100 samples, so contupd 100 and shpparam2 25
         ' give four bumps.
-        Dim j As Double = CSng(Math.PI) * i / ((contupd * shpparam2) / 100)
+        Dim j As Double = PI * i / ((contupd * shpparam2) / 100)
         Ovall = Math.Abs(((contleftd * shpparam1) / 100) * Math.Sin(j))
     End Function
     Private Function Ovall1(ByVal i As Integer) As Single
         If shpparam2 < 10 Then
             shpparam2 = 10
         End If
-        Dim j As Double = CSng(Math.PI) * i / ((contupd * shpparam2) / 100)
+        Dim j As Double = PI * i / ((contupd * shpparam2) / 100)
         Ovall1 = Math.Abs(((contleftd * shpparam1) / 100) * Math.Sin(j))
     End Function
 
@@ -1003,8 +1003,8 @@ Class Bordercl
     Private Function sif(ByVal i As Integer) As Single
         Dim j, m, k, n As Double
         m = 0.075 * shpparam2 + 0.25
-        n = CSng(Math.PI) / contupd * m
-        k = CSng(Math.PI) * shpparam3 / 100
+        n = PI / contupd * m
+        k = PI * shpparam3 / 100
         j = (contleftd * shpparam1 / 100 + contleftd * shpparam1 / 100 * Math.Sin((n) * i))
         If j > contleftd Then
             j = contleftd
@@ -1016,8 +1016,8 @@ Class Bordercl
         Dim j, m, k As Double
         Dim n As Double
         m = 0.075 * shpparam2 + 0.25
-        k = CSng(Math.PI) / contupd * m
-        n = CSng(Math.PI) * shpparam3 / 100
+        k = PI / contupd * m
+        n = PI * shpparam3 / 100
         j = (contleftd * shpparam1 / 100 + contleftd * shpparam1 / 100 * Math.Sin((k) * i + n))
         If j > contleftd Then
             j = contleftd
@@ -1084,7 +1084,7 @@ Class Bordercl
             directs = 0
         Else
             Dim rast, radang As Double
-            radang = shpparam1 * (CSng(Math.PI) / 180)
+            radang = shpparam1 * (PI / 180)
             rast = contupd * Math.Cos(radang)
             If i > rast Then
                 directs = ellipse(2 * contupd, contleftd, i, 1)

@@ -39,7 +39,7 @@ Public Class Form1
         sets.offsetlogicalX = 30
         sets.offsetlogicalY = 40
         sets.dens = sets.logicalX
-        sets.Alpha = 180
+        sets.Alpha = midlleofangle
         sets.prospect = 50
 
         ' Добавьте код инициализации под вызовом InitializeComponent.

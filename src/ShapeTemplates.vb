@@ -838,7 +838,7 @@ Partial Public Class ShapeTemplates
     ''' nothing.
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        TrackBar1.Value = 180
+        TrackBar1.Value = midlleofangle
         displ()
     End Sub
 
@@ -859,7 +859,7 @@ Partial Public Class ShapeTemplates
     Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
         RadioButton1.Checked = True
         RadioButton3.Checked = True
-        TrackBar1.Value = 180
+        TrackBar1.Value = midlleofangle
         TrackBar2.Value = 50
         TrackBar3.Value = 50
         RadioButton9.Checked = True

@@ -139,7 +139,7 @@ Public Class igshape
 
         Next
         'Поворот массива-холста на указанный угол.
-        If isets.Alpha <> 180 Then
+        If isets.Alpha <> midlleofangle Then
             rotate(linelength1, isets.Alpha)
         End If
 
@@ -149,7 +149,7 @@ Public Class igshape
         Dim b As Single
         Dim a As Integer
         Dim sinAlpha, cosAlpha, nx, ny, dx, dy As Double
-        b = (Alpha - 180) * PI / 180
+        b = (Alpha - midlleofangle) * PI / 180
         nx = isets.logicalX / 2 + isets.offsetlogicalX
         ny = isets.logicalY / 2 + isets.offsetlogicalY
         sinAlpha = Math.Sin(b)
