@@ -176,7 +176,6 @@ Class Bordercl
             Select Case isets.povorxy
                 Case 1
                     For i = 0 To contupd
-                        smsl = border3(1, i) * m
                         rtn(i).x = beginlogicalX + param2 + border3(1, i) * m
                         rtn(2 * contup - 1 - i).x = beginlogicalX + param3D + (contleftd - border3(3, i)) * m
                     Next
@@ -187,7 +186,6 @@ Class Bordercl
                     Next
                 Case 3
                     For i = 0 To contupd
-                        smsl = koef - border3(1, i) * m
                         rtn(i).x = beginlogicalX + param2 + (param1 - border3(1, i) * m)
                         rtn(2 * contup - 1 - i).x = beginlogicalX + param3D + (param1 - (contleftd - border3(3, i)) * m)
                     Next
@@ -1001,10 +999,9 @@ Class Bordercl
     ''' before the cap. sif1 adds a phase shift of shpparam3 % of pi.
     ''' </summary>
     Private Function sif(ByVal i As Integer) As Single
-        Dim j, m, k, n As Double
+        Dim j, m, n As Double
         m = 0.075 * shpparam2 + 0.25
         n = PI / contupd * m
-        k = PI * shpparam3 / 100
         j = (contleftd * shpparam1 / 100 + contleftd * shpparam1 / 100 * Math.Sin((n) * i))
         If j > contleftd Then
             j = contleftd
@@ -1242,7 +1239,6 @@ Class Bordercl
     ''' </summary>
     Private Function Inclin11(ByVal i As Integer) As Single
         Dim k, m As Double
-        Dim j As Single
         If shpparam1 >= 50 Then
             k = (shpparam1 - 50) * contupd * 2 / 100
             If i >= k Then
@@ -1258,20 +1254,17 @@ Class Bordercl
                 m = directline(k, 0, contupd, contleftd, i)
             End If
         End If
-        Dim n, p As Double
+        Dim n As Double
         If shpparam2 >= 50 Then
             n = directline(contupd, 0, 0, contleftd * (shpparam2 - 50) / 50, i)
         Else
             n = directline(0, 0, contupd, contleftd * (50 - shpparam2) / 50, i)
         End If
-        p = IIf(m > n, m, n)
-        j = p
-        Inclin11 = j
+        Inclin11 = IIf(m > n, m, n)
 
     End Function
     Private Function Inclin12(ByVal i As Integer) As Single
         Dim k, m As Double
-        Dim j As Single
         If shpparam1 >= 50 Then
             k = contupd - (shpparam1 - 50) * contupd * 2 / 100
             If i >= k Then
@@ -1287,15 +1280,13 @@ Class Bordercl
                 m = 0
             End If
         End If
-        Dim n, p As Double
+        Dim n As Double
         If shpparam2 >= 50 Then
             n = directline(contupd, contleftd * (shpparam2 - 50) / 50, 0, 0, i)
         Else
             n = directline(contupd, 0, 0, contleftd * (50 - shpparam2) / 50, i)
         End If
-        p = IIf(m > n, m, n)
-        j = p
-        Inclin12 = j
+        Inclin12 = IIf(m > n, m, n)
     End Function
 
     ''' <summary>

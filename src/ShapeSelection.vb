@@ -5,9 +5,6 @@ Public Class ShapeSelection
     ''' Maps a click to a 1-based cell: (100, 60) gives column 4 (100 / 29.4) and row 3 (60 / 27.3).
     ''' </summary>
     Private Sub ShapeSelection_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown
-        Dim mx, my1 As Integer
-        mx = Me.Height
-        my1 = Me.ClientSize.Height
         X = Math.Floor(e.X / Me.shagX) + 1
         Y = Math.Floor(e.Y / Me.shagY) + 1
         ' DialogResult ends ShowDialog without disposing the picker; a plain Hide leaves the owner
