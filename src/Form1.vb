@@ -238,13 +238,13 @@ Public Class Form1
             ney = wdy
         End If
         Dim buffer As New Bitmap(nex, ney)
-        Dim bm As Graphics = Graphics.FromImage(buffer)
+        Dim g As Graphics = Graphics.FromImage(buffer)
         Dim i As Integer
-        bm.Clear(Pic11.BackColor)
+        g.Clear(Pic11.BackColor)
         For i = 0 To (hnl)
-            bm.DrawLines(Pen1, linecoord)
+            g.DrawLines(Pen1, linecoord)
         Next
-        bm.Dispose()
+        g.Dispose()
         Pen1.Dispose()
         Pic11.Image = buffer
         ' True keeps the image on the clipboard after the program exits.
@@ -300,10 +300,10 @@ Public Class Form1
         Dim width As Integer = picBox.Width
         Dim height As Integer = picBox.Height
         Dim buffer As New Bitmap(width, height)
-        Dim bm As Graphics = Graphics.FromImage(buffer)
-        bm.Clear(picBox.BackColor)
-        bm.DrawLines(Pen1, linecoord)
-        bm.Dispose()
+        Dim g As Graphics = Graphics.FromImage(buffer)
+        g.Clear(picBox.BackColor)
+        g.DrawLines(Pen1, linecoord)
+        g.Dispose()
         Pen1.Dispose()
         picBox.Image = buffer
         picBox.Refresh()

@@ -261,10 +261,10 @@ Partial Public Class ShapeTemplates
             pnt(i).Y = dy + (ig.resultY(i) - miny) * k
         Next
         Dim buffer As New Bitmap(width, height)
-        Dim bm As Graphics = Graphics.FromImage(buffer)
-        bm.Clear(picBox.BackColor)
-        bm.DrawLines(Pens.Black, pnt)
-        bm.Dispose()
+        Dim g As Graphics = Graphics.FromImage(buffer)
+        g.Clear(picBox.BackColor)
+        g.DrawLines(Pens.Black, pnt)
+        g.Dispose()
         picBox.Image = buffer
     End Sub
 
