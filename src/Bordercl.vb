@@ -812,8 +812,8 @@ Class Bordercl
         k = Math.Round((shpparam2 - 50) / 100 * contupd)
         m = contupd + 2 * j
         n = (i * 2) + j + k
-        ' Samples outside the arc window get the full half-depth.
-        If n > m Or n < 0 Then
+        ' Samples outside the arc window, or in a window of width 0, get the full half-depth.
+        If n > m Or n < 0 Or m = 0 Then
             Camomile = contleftd / 2
         Else
             Camomile = contleftd / 2 - ellipse(m, contleftd / 2, n)
@@ -828,7 +828,7 @@ Class Bordercl
         k = Math.Round((shpparam2 - 50) / 100 * contupd)
         m = contupd + 2 * j
         n = (i * 2) + j + k
-        If n > m Or n < 0 Then
+        If n > m Or n < 0 Or m = 0 Then
             Camomile1 = contleftd / 2
         Else
             Camomile1 = contleftd / 2 - ellipse(m, contleftd / 2, n)

@@ -59,6 +59,16 @@ Public Class GeneratorTests
     End Sub
 
     <Fact>
+    Public Sub CamomileWithItsFirstSliderAtZeroBuildsAClosedOutline()
+        ' At density 57 the arc window of code 21 has width 0 for one sample.
+        igen.MainInput(57, 300, 290, 10, 20, 21, 0, 0, 50, 50, 0, 0, 0, 1, 1, 180, 50, 50)
+        Dim pnt() As Point = Points()
+        Assert.Equal(114, igen.linelength)
+        Assert.Equal(pnt(0), pnt(114))
+        Assert.True(pnt.All(Function(p) p.X >= 10 And p.X <= 310 And p.Y >= 20 And p.Y <= 310))
+    End Sub
+
+    <Fact>
     Public Sub BothSizesZeroKeepThePreviousOutline()
         Dim pnt() As Point = Build(30, 200, 100)
         Build(80, 0, 0)
