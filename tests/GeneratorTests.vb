@@ -60,7 +60,7 @@ Public Class GeneratorTests
 
     <Fact>
     Public Sub CamomileWithItsFirstSliderAtZeroBuildsAClosedOutline()
-        ' At density 57 the arc window of code 21 has width 0 for one sample.
+        ' At density 57 the arc window of code 21 has width 0, and one sample falls in it.
         igen.MainInput(57, 300, 290, 10, 20, 21, 0, 0, 50, 50, 0, 0, 0, 1, 1, 180, 50, 50)
         Dim pnt() As Point = Points()
         Assert.Equal(114, igen.linelength)
